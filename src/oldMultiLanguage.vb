@@ -1,0 +1,322 @@
+''' <summary>
+''' Provides MultiLanguage Support to GUI Applications.
+''' </summary>
+''' <remarks></remarks>
+Public Class oldMultiLanguage
+    Dim gLangFile As String = ""
+    Dim gLang As String = ""
+
+
+    ''' <summary>
+    ''' The form, combo box and file path are fields so that button_Click can reach what
+    ''' formLangSelect set up.
+    ''' </summary>
+    Dim form As Form = New Form
+    Dim combo As New ComboBox
+    Dim tempLangFile As String = ""
+
+
+    ''' <summary>
+    ''' Gets the Saved Language from the LangFile.
+    ''' </summary>
+    ''' <param name="sFile">The File, if you want to Read from this.</param>
+    ''' <returns>Returns the Language as String.</returns>
+    ''' <remarks></remarks>
+    Public Function getSavedLang(Optional ByVal sFile As String = "") As String
+        Dim l As String()
+        If sFile = "" Then
+            l = IO.File.ReadAllLines(gLangFile, System.Text.Encoding.UTF7)
+        Else
+            l = IO.File.ReadAllLines(sFile, System.Text.Encoding.UTF7)
+        End If
+
+        Return l(0)
+    End Function
+
+    ''' <summary>
+    ''' Lists the Languages the Language-File can Provide.
+    ''' </summary>
+    ''' <param name="sFile">The File, which Languages you want to know.</param>
+    ''' <returns>Returns the Languages.</returns>
+    ''' <remarks></remarks>
+    Public Function getLangs(ByVal sFile As String) As List(Of String)
+        Dim Return_List As New List(Of String)
+
+        ' When the file is empty, the list holds the single entry "Error".
+        If getLangCount(sFile) <= 0 Then
+            Return_List.Add("Error")
+            Return Return_List
+        End If
+
+        Dim l As String()
+        l = IO.File.ReadAllLines(sFile, System.Text.Encoding.UTF7)
+
+        For i As Integer = 0 To UBound(l)
+            ' A header line is ";[" followed by the name. Anything from "//" onward is dropped, so
+            ' ";[English//note" lists as "English".
+            If l(i).StartsWith(";[") Then
+                l(i) = l(i).Substring(2).ToString
+                Dim d As Integer = l(i).IndexOf("//")
+                If d <> -1 Then l(i) = l(i).Substring(0, d)
+                Return_List.Add(l(i))
+            End If
+        Next
+
+        Return Return_List
+
+    End Function
+
+    ''' <summary>
+    ''' Sets the Language.
+    ''' </summary>
+    ''' <param name="sLang">The Language which should be set.</param>
+    ''' <returns>Returns an Integer.</returns>
+    ''' <remarks></remarks>
+    Public Function setLang(ByVal sLang As String)
+        gLang = sLang
+        Return 1
+    End Function
+
+    ''' <summary>
+    ''' Sets the LangFile.
+    ''' </summary>
+    ''' <param name="sFile">The LangFile.</param>
+    ''' <param name="bSetSavedLang">Optional: Will set the Language to the Langfile-default.</param>
+    ''' <returns>Returns an Integer.</returns>
+    ''' <remarks></remarks>
+    Public Function setFile(ByVal sFile As String, Optional ByVal bSetSavedLang As Boolean = False)
+        gLangFile = sFile
+        If bSetSavedLang Then gLang = getSavedLang(sFile)
+        Return 1
+    End Function
+
+    ''' <summary>
+    ''' Gets the Expression for a defined Language
+    ''' </summary>
+    ''' <param name="sExpression">An expression, e.g. For The 1. Button</param>
+    ''' <param name="sVariables">Optional: Array, which provides values to replace %var in the Expression. Note: If you have 2x%var in line, you must add 2 values.</param>
+    ''' <returns>Returns a String.</returns>
+    ''' <remarks></remarks>
+    Public Function getML(ByVal sExpression As String, ByVal ParamArray sVariables() As String) As String
+
+        Try
+            If gLang = "" Then Return "Error"
+            If gLangFile = "" Then Return "Error"
+
+            'Open File
+            Dim getLine As String()
+            getLine = IO.File.ReadAllLines(gLangFile)
+            Dim OpenLine As Integer = -1
+
+            'Look for Correct Lang
+            For i As Integer = 1 To UBound(getLine)
+                If getLine(i).StartsWith(";[" & gLang) Then OpenLine = i
+            Next
+
+            If OpenLine = -1 Then Return "Error1"
+
+            'Lets the Magic work
+            For i As Integer = OpenLine + 1 To UBound(getLine)
+                ' A line ending in "];" closes the section. If the key is not found before it, the
+                ' result is "Error2". The other codes are: "Error" for no language or file set,
+                ' "Error1" for no section, "Error3" for end of file, and "Error4" for any
+                ' exception.
+                If getLine(i).EndsWith("];") Then Return "Error2"
+
+                If getLine(i).StartsWith("//") = False Then
+                    ' Only the text between the first and second "=" is used. For example, "btn1 =
+                    ' Save = now" yields "Save".
+                    Dim expr As String() = Split(getLine(i), "=")
+
+                    If Trim(expr(0)) = Trim(sExpression) Then
+                        ' Placeholders are filled before the "//" cut and the %n conversion. An
+                        ' inserted value containing "//" or "%n" is therefore also cut or turned
+                        ' into a line break.
+                        If UBound(sVariables) >= 0 Then
+                            expr(1) = replaceParameters(sVariables, expr(1))
+                        End If
+                        Dim d As Integer = expr(1).IndexOf("//")
+                        If d <> -1 Then expr(1) = expr(1).Substring(0, d)
+
+                        expr(1) = expr(1).Replace("%n", vbNewLine)
+
+                        Return Trim(expr(1))
+                    End If
+
+                End If
+            Next
+
+            Return "Error3"
+        Catch
+            Return "Error4"
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Gets the Language Count from the LangFile or simply the given one.
+    ''' </summary>
+    ''' <param name="sFile">The File, you want to Scan.</param>
+    ''' <returns>Returns an Integer.</returns>
+    ''' <remarks></remarks>
+    Public Function getLangCount(Optional ByVal sFile As String = "") As Integer
+        Dim counter As Integer, wnP As Integer
+        Dim DataStr As String = ""
+
+        If sFile = "" Then
+            DataStr = IO.File.ReadAllText(gLangFile)
+        Else
+            DataStr = IO.File.ReadAllText(sFile)
+        End If
+
+        If DataStr.ToString = "" Then Return (-1)
+
+        counter = 0
+        wnP = 0
+        For scanCounter As Integer = 0 To 1000
+            ' The search starts at index 1, so a ";[" at the very start of the text is not
+            ' counted. The result is the number of hits plus one, so two headers after the first
+            ' line give 3. Only an empty file returns -1.
+            wnP = DataStr.IndexOf(";[", wnP + 1)
+            If wnP = -1 Then Exit For
+            counter += 1
+        Next
+
+        Return counter + 1
+    End Function
+
+
+    ''' <summary>
+    ''' Gets the Amount of Variables to Replace in String from a LangString.
+    ''' </summary>
+    ''' <param name="data">The String where you want to Scan for Variables.</param>
+    ''' <returns>Returns an Integer, which shows, how many Variables can you include.</returns>
+    ''' <remarks></remarks>
+    Public Function getVarCount(ByVal data As String) As Integer
+        Dim counter As Integer = 0
+        Dim wnp As Integer = 0
+
+        For counter1 As Integer = 0 To Len(data)
+            wnp = data.IndexOf("%var", wnp + 1)
+            If wnp = -1 Then Exit For
+            counter += 1
+        Next
+
+        Return counter
+    End Function
+
+    'Replaces %var1 to %var20 with any given Parameter.
+    Private Function replaceParameters(ByVal parameters As Array, ByVal data As String) As String
+        Dim mlLib As MultiLanguage
+        Dim values As String() = parameters
+        mlLib = New MultiLanguage
+        data = data.Insert(0, " ")
+
+        ' The number of values must equal the number of placeholders. Otherwise the text "Error"
+        ' is returned in place of the translation.
+        If UBound(values) + 1 = mlLib.getVarCount(data) Then
+            'passt
+            Dim fPos As Integer
+            ' Placeholders are filled strictly left to right in argument order, and only the four
+            ' characters "%var" are replaced each time.
+            For i As Integer = 0 To mlLib.getVarCount(data) - 1
+                fPos = data.IndexOf("%var")
+                data = data.Remove(fPos, 4)
+                data = data.Insert(fPos, values(i))
+            Next
+            data = data.Remove(0, 1)
+            Return data
+        Else
+            'passt nicht
+            Return ("Error")
+        End If
+    End Function
+
+
+    ''' <summary>
+    ''' A simple Form Module to select your Language.
+    ''' </summary>
+    ''' <param name="sFile">The LangFile from which !you want to display the values.</param>
+    ''' <remarks></remarks>
+    Public Sub formLangSelect(ByVal sFile As String)
+        If sFile <> "" Then
+            tempLangFile = sFile
+
+            With form
+                .Text = "Select Your Language"
+                .FormBorderStyle = Windows.Forms.FormBorderStyle.FixedDialog
+                .Size = New Point(230, 115)
+            End With
+
+            Dim lbl As New Label
+            Dim btn As New Button
+
+            With combo
+                .Location = New Point(70, 20)
+                .Width += 10
+            End With
+
+            With lbl
+                .Text = "Language"
+                .Location = New Point(8, 20)
+            End With
+
+            With btn
+                .Text = "OK"
+                ' Aligns the right edge of the button with the right edge of the combo box.
+                .Location = New Point(combo.Location.X + combo.Width - btn.Width, 50)
+            End With
+
+            form.Controls.Add(combo)
+            form.Controls.Add(lbl)
+            form.Controls.Add(btn)
+
+            Dim langList As New List(Of String)
+            langList = getLangs(sFile)
+            combo.Text = "Select your Language"
+            For i As Integer = 0 To langList.Count - 1
+                combo.Items.Add(langList(i))
+            Next
+
+            AddHandler btn.Click, AddressOf button_Click
+
+            form.ShowDialog()
+        End If
+    End Sub
+
+    'Saves the Language
+    Private Sub button_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            If combo.SelectedIndex <> -1 Then
+                ' The dialog closes before saving, so the message boxes appear after it is gone.
+                form.Close()
+                If combo.Items(combo.SelectedIndex) = getSavedLang(tempLangFile) Then
+                    MessageBox.Show("You already have this Language saved!", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Else
+                    'Save...
+                    Dim read As New IO.StreamReader(tempLangFile)
+                    Dim set0 As List(Of String) = New List(Of String)
+                    While Not read.EndOfStream
+                        set0.Add(read.ReadLine)
+                    End While
+                    read.Close()
+                    ' Only the first line is replaced, and every other line is written back
+                    ' unchanged.
+                    set0.Item(0) = combo.Items(combo.SelectedIndex)
+                    Dim write As New IO.StreamWriter(tempLangFile)
+                    For Each sElement As String In set0
+                        write.WriteLine(sElement)
+                    Next
+                    write.Flush()
+                    write.Close()
+                    MessageBox.Show("Language " & combo.Items(combo.SelectedIndex) & " saved.", "Save", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
+            Else
+                MessageBox.Show("You must select a Language", "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Unknown Error. Try it again, please.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+
+    End Sub
+
+End Class
