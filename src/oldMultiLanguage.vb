@@ -2,7 +2,7 @@
 ''' Provides MultiLanguage Support to GUI Applications.
 ''' </summary>
 ''' <remarks></remarks>
-Public Class oldMultiLanguage
+Public Class MultiLanguage
     Dim gLangFile As String = ""
     Dim gLang As String = ""
 
