@@ -77,9 +77,10 @@ Public Class frmPath
         AddHandler xextoolprocs.OutputDataReceived, New DataReceivedEventHandler(AddressOf ProcessOutputDataReceived)
         xextoolprocs.StartInfo.FileName = "xextool.exe"
         ' With path \Device\Flash\a.xex, output C:\o.xex and input C:\i.xex this gives
-        ' -a\Device\Flash\a.xex -o "C:\o.xex" "C:\i.xex". The path is not quoted, so it passes as
-        ' one argument only without spaces.
-        xextoolprocs.StartInfo.Arguments = " -a" & cmdBoundingPath.Text & " " & "-o" & " """ & cmdsavexex.Text & """ """ & cmdsearchxexBox.Text & """"
+        ' -a"\Device\Flash\a.xex" -o "C:\o.xex" "C:\i.xex". The path is quoted like the files, so
+        ' it passes as one argument with its spaces and backslashes; backslashes at its end are
+        ' doubled, so that the default path \ gives -a"\\" and does not escape the closing quote.
+        xextoolprocs.StartInfo.Arguments = " -a""" & System.Text.RegularExpressions.Regex.Replace(cmdBoundingPath.Text, "\\+$", "$0$0") & """ " & "-o" & " """ & cmdsavexex.Text & """ """ & cmdsearchxexBox.Text & """"
         ' Output redirection requires shell execute to be off.
         xextoolprocs.StartInfo.UseShellExecute = False
         xextoolprocs.StartInfo.RedirectStandardOutput = True

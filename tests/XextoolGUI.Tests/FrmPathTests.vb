@@ -32,6 +32,50 @@ Public Class FrmPathTests
     End Sub
 
     <Fact>
+    Public Sub Write_RunsXextoolWithTheBoundingPathAsTypedAndLogsItsLines()
+        Dim input As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllBytes(input, {1, 2, 3})
+        Dim output As String = input & ".out"
+        Using window As New frmPath()
+            window.Show()
+            window.cmdBoundingPath.Text = "\Device\Flash\my game.xex"
+            window.cmdsearchxexBox.Text = input
+            window.cmdsavexex.Text = output
+
+            window.cmdcreate.PerformClick()
+            Dim log As String = WaitForLog(window, "Wrote ")
+
+            Assert.StartsWith("Starting xextool...", log)
+            Assert.Contains("Bounding path: \Device\Flash\my game.xex" & Environment.NewLine, log)
+            Assert.Equal(New Byte() {1, 2, 3}, IO.File.ReadAllBytes(output))
+        End Using
+        IO.File.Delete(input)
+        IO.File.Delete(output)
+    End Sub
+
+    <Fact>
+    Public Sub Write_WithoutInput_LogsTheErrorOfXextool()
+        Using window As New frmPath()
+            window.Show()
+            window.cmdsavexex.Text = IO.Path.Combine(IO.Path.GetTempPath(), "never.xex")
+
+            window.cmdcreate.PerformClick()
+
+            Assert.Contains("Error: no input file given", WaitForLog(window, "Error"))
+        End Using
+    End Sub
+
+    'Pumps the window's messages until the log holds the text, for at most ten seconds.
+    Private Shared Function WaitForLog(ByVal window As frmPath, ByVal text As String) As String
+        Dim until As Date = Date.Now.AddSeconds(10)
+        While Not window.xextoolLogBox.Text.Contains(text) AndAlso Date.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Return window.xextoolLogBox.Text
+    End Function
+
+    <Fact>
     Public Sub Clear_EmptiesTheBoxesAndResetsTheBoundingPath()
         Using window As New frmPath()
             window.Show()
