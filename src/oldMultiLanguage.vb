@@ -124,22 +124,21 @@ Public Class MultiLanguage
                 If getLine(i).EndsWith("];") Then Return "Error2"
 
                 If getLine(i).StartsWith("//") = False Then
-                    ' Only the text between the first and second "=" is used. For example, "btn1 =
-                    ' Save = now" yields "Save".
-                    Dim expr As String() = Split(getLine(i), "=")
+                    ' All of the line after the first "=" is used. For example, "btn1 = Save = now"
+                    ' yields "Save = now".
+                    Dim expr As String() = Split(getLine(i), "=", 2)
 
                     If Trim(expr(0)) = Trim(sExpression) Then
-                        ' Placeholders are filled before the "//" cut and the %n conversion. An
-                        ' inserted value containing "//" or "%n" is therefore also cut or turned
-                        ' into a line break.
-                        If UBound(sVariables) >= 0 Then
-                            expr(1) = replaceParameters(sVariables, expr(1))
-                        End If
                         Dim d As Integer = expr(1).IndexOf("//")
                         If d <> -1 Then expr(1) = expr(1).Substring(0, d)
 
                         expr(1) = expr(1).Replace("%n", vbNewLine)
 
+                        ' Placeholders are filled after the "//" cut and the %n conversion, so an
+                        ' inserted value keeps its "//" and "%n".
+                        If UBound(sVariables) >= 0 Then
+                            expr(1) = replaceParameters(sVariables, expr(1))
+                        End If
                         Return Trim(expr(1))
                     End If
 
@@ -171,17 +170,16 @@ Public Class MultiLanguage
         If DataStr.ToString = "" Then Return (-1)
 
         counter = 0
-        wnP = 0
+        wnP = -1
         For scanCounter As Integer = 0 To 1000
-            ' The search starts at index 1, so a ";[" at the very start of the text is not
-            ' counted. The result is the number of hits plus one, so two headers after the first
-            ' line give 3. Only an empty file returns -1.
+            ' The search starts at index 0, and each ";[" counts as one section, so two headers
+            ' after the first line give 2. Only an empty file returns -1.
             wnP = DataStr.IndexOf(";[", wnP + 1)
             If wnP = -1 Then Exit For
             counter += 1
         Next
 
-        Return counter + 1
+        Return counter
     End Function
 
 

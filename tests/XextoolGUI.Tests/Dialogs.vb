@@ -24,4 +24,9 @@ Module Dialogs
                       End Sub)
     End Sub
 
+    'The text of a Mono message box, which draws it itself instead of holding it in a label.
+    Public Function MessageText(ByVal box As Form) As String
+        Return box.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(box)
+    End Function
+
 End Module
