@@ -32,8 +32,12 @@ Public Class frmPath
     Private Sub ProcessOutputDataReceived(sender As Object, e As DataReceivedEventArgs)
         If Not String.IsNullOrEmpty(e.Data) Then
             ' OutputDataReceived is raised off the UI thread, so the log box is updated through
-            ' Invoke. Null marks the end of output and is skipped along with empty lines.
-            Invoke(New UpdateTextBoxTextDelegate(AddressOf UpdateTextBoxText), e.Data)
+            ' Invoke. Null marks the end of output and is skipped along with empty lines. Lines
+            ' that come after the window is closed have no log box left and are dropped.
+            Try
+                Invoke(New UpdateTextBoxTextDelegate(AddressOf UpdateTextBoxText), e.Data)
+            Catch ex As InvalidOperationException When Not IsHandleCreated
+            End Try
         End If
     End Sub
 

@@ -65,6 +65,30 @@ Public Class FrmPathTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Write_ThenClosingTheWindow_DropsTheLinesThatStillCome()
+        Dim input As String = IO.Path.GetTempFileName()
+        Dim output As String = input & ".out"
+        Using window As New frmPath()
+            window.Show()
+            window.cmdsearchxexBox.Text = input
+            window.cmdsavexex.Text = output
+
+            window.cmdcreate.PerformClick()
+        End Using
+        'xextool prints its lines before it writes the output; a line that reached the closed
+        'window would end this test run.
+        Dim until As Date = Date.Now.AddSeconds(10)
+        While Not IO.File.Exists(output) AndAlso Date.Now < until
+            Threading.Thread.Sleep(20)
+        End While
+        Threading.Thread.Sleep(500)
+
+        Assert.True(IO.File.Exists(output))
+        IO.File.Delete(input)
+        IO.File.Delete(output)
+    End Sub
+
     'Pumps the window's messages until the log holds the text, for at most ten seconds.
     Private Shared Function WaitForLog(ByVal window As frmPath, ByVal text As String) As String
         Dim until As Date = Date.Now.AddSeconds(10)
