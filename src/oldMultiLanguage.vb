@@ -25,9 +25,9 @@ Public Class MultiLanguage
     Public Function getSavedLang(Optional ByVal sFile As String = "") As String
         Dim l As String()
         If sFile = "" Then
-            l = IO.File.ReadAllLines(gLangFile, System.Text.Encoding.UTF7)
+            l = IO.File.ReadAllLines(gLangFile, System.Text.Encoding.UTF8)
         Else
-            l = IO.File.ReadAllLines(sFile, System.Text.Encoding.UTF7)
+            l = IO.File.ReadAllLines(sFile, System.Text.Encoding.UTF8)
         End If
 
         Return l(0)
@@ -49,7 +49,7 @@ Public Class MultiLanguage
         End If
 
         Dim l As String()
-        l = IO.File.ReadAllLines(sFile, System.Text.Encoding.UTF7)
+        l = IO.File.ReadAllLines(sFile, System.Text.Encoding.UTF8)
 
         For i As Integer = 0 To UBound(l)
             ' A header line is ";[" followed by the name. Anything from "//" onward is dropped, so

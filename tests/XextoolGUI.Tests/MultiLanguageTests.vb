@@ -11,6 +11,8 @@ Public Class MultiLanguageTests
         ";[German",
         "1 = Hallo"}
 
+    Private Shared ReadOnly French As String() = {"Français", ";[Français", "1 = Bonjour"}
+
     Private Shared Function LangFile(ByVal lines As String()) As String
         Dim file As String = IO.Path.GetTempFileName()
         IO.File.WriteAllLines(file, lines)
@@ -27,6 +29,8 @@ Public Class MultiLanguageTests
         Assert.Equal("a = b", ml.getML("2"))
         ml.setLang("German")
         Assert.Equal("Hallo", ml.getML("1"))
+        ml.setFile(LangFile(French), True)
+        Assert.Equal("Bonjour", ml.getML("1"))
     End Sub
 
     <Fact>
@@ -61,6 +65,7 @@ Public Class MultiLanguageTests
 
         Assert.Equal({"English", "German"}, ml.getLangs(file))
         Assert.Equal(2, ml.getLangCount(file))
+        Assert.Equal({"Français"}, ml.getLangs(LangFile(French)))
         Assert.Equal({"Error"}, ml.getLangs(LangFile({})))
     End Sub
 
