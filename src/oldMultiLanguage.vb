@@ -109,8 +109,10 @@ Public Class MultiLanguage
             Dim OpenLine As Integer = -1
 
             'Look for Correct Lang
+            ' The header must name the language whole, as getLangs lists it, so that "English"
+            ' does not open a later ";[English (UK)" section.
             For i As Integer = 1 To UBound(getLine)
-                If getLine(i).StartsWith(";[" & gLang) Then OpenLine = i
+                If getLine(i) = ";[" & gLang OrElse getLine(i).StartsWith(";[" & gLang & "//") Then OpenLine = i
             Next
 
             If OpenLine = -1 Then Return "Error1"

@@ -11,7 +11,7 @@ Public Class MultiLanguageTests
         ";[German",
         "1 = Hallo"}
 
-    Private Shared ReadOnly French As String() = {"Français", ";[Français", "1 = Bonjour"}
+    Private Shared ReadOnly French As String() = {"Français", ";[Français", "1 = Bonjour", "];", ";[Français (Canada)", "1 = Allo"}
 
     Private Shared Function LangFile(ByVal lines As String()) As String
         Dim file As String = IO.Path.GetTempFileName()
@@ -65,7 +65,7 @@ Public Class MultiLanguageTests
 
         Assert.Equal({"English", "German"}, ml.getLangs(file))
         Assert.Equal(2, ml.getLangCount(file))
-        Assert.Equal({"Français"}, ml.getLangs(LangFile(French)))
+        Assert.Equal({"Français", "Français (Canada)"}, ml.getLangs(LangFile(French)))
         Assert.Equal({"Error"}, ml.getLangs(LangFile({})))
     End Sub
 
