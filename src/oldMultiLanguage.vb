@@ -240,6 +240,10 @@ Public Class MultiLanguage
     Public Sub formLangSelect(ByVal sFile As String)
         If sFile <> "" Then
             tempLangFile = sFile
+            ' Each call builds a new dialog, so a second call does not add the label, button and
+            ' languages again or widen the combo box once more.
+            form = New Form
+            combo = New ComboBox
 
             With form
                 .Text = "Select Your Language"
