@@ -11,8 +11,8 @@ Public Class MultiLanguage
     ''' The form, combo box and file path are fields so that button_Click can reach what
     ''' formLangSelect set up.
     ''' </summary>
-    Dim form As Form = New Form
-    Dim combo As New ComboBox
+    Dim form As Form
+    Dim combo As ComboBox
     Dim tempLangFile As String = ""
 
 
