@@ -78,10 +78,7 @@ Public Class FrmPathTests
         End Using
         'xextool prints its lines before it writes the output; a line that reached the closed
         'window would end this test run.
-        Dim until As Date = Date.Now.AddSeconds(10)
-        While Not IO.File.Exists(output) AndAlso Date.Now < until
-            Threading.Thread.Sleep(20)
-        End While
+        WaitUntil(Function() IO.File.Exists(output))
         Threading.Thread.Sleep(500)
 
         Assert.True(IO.File.Exists(output))
@@ -89,15 +86,20 @@ Public Class FrmPathTests
         IO.File.Delete(output)
     End Sub
 
-    'Pumps the window's messages until the log holds the text, for at most ten seconds.
+    'Waits until the log holds the text and returns the log.
     Private Shared Function WaitForLog(ByVal window As frmPath, ByVal text As String) As String
+        WaitUntil(Function() window.xextoolLogBox.Text.Contains(text))
+        Return window.xextoolLogBox.Text
+    End Function
+
+    'Pumps the messages until the condition holds, for at most ten seconds.
+    Private Shared Sub WaitUntil(ByVal done As Func(Of Boolean))
         Dim until As Date = Date.Now.AddSeconds(10)
-        While Not window.xextoolLogBox.Text.Contains(text) AndAlso Date.Now < until
+        While Not done() AndAlso Date.Now < until
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         End While
-        Return window.xextoolLogBox.Text
-    End Function
+    End Sub
 
     <Fact>
     Public Sub Clear_EmptiesTheBoxesAndResetsTheBoundingPath()
