@@ -21,7 +21,7 @@ Public Class frmPath
     Private Sub UpdateTextBoxText(ByVal text As String)
         ' CheckBox1 starts checked and hidden, so each output line is appended. If it were
         ' unchecked, the box would show only the latest line.
-        If CheckBox1.Checked = True = True Then
+        If CheckBox1.Checked Then
             xextoolLogBox.AppendText(Environment.NewLine)
             xextoolLogBox.AppendText(text & Environment.NewLine)
             Return
