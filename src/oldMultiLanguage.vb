@@ -55,7 +55,7 @@ Public Class MultiLanguage
             ' A header line is ";[" followed by the name. Anything from "//" onward is dropped, so
             ' ";[English//note" lists as "English".
             If l(i).StartsWith(";[") Then
-                l(i) = l(i).Substring(2).ToString
+                l(i) = l(i).Substring(2)
                 Dim d As Integer = l(i).IndexOf("//")
                 If d <> -1 Then l(i) = l(i).Substring(0, d)
                 Return_List.Add(l(i))
@@ -169,7 +169,7 @@ Public Class MultiLanguage
             DataStr = IO.File.ReadAllText(sFile)
         End If
 
-        If DataStr.ToString = "" Then Return (-1)
+        If DataStr = "" Then Return (-1)
 
         counter = 0
         wnP = -1
