@@ -205,20 +205,17 @@ Public Class MultiLanguage
     End Function
 
     'Replaces %var1 to %var20 with any given Parameter.
-    Private Function replaceParameters(ByVal parameters As Array, ByVal data As String) As String
-        Dim mlLib As MultiLanguage
-        Dim values As String() = parameters
-        mlLib = New MultiLanguage
+    Private Function replaceParameters(ByVal values As String(), ByVal data As String) As String
         data = data.Insert(0, " ")
 
         ' The number of values must equal the number of placeholders. Otherwise the text "Error"
         ' is returned in place of the translation.
-        If UBound(values) + 1 = mlLib.getVarCount(data) Then
+        If UBound(values) + 1 = getVarCount(data) Then
             'passt
             Dim fPos As Integer
             ' Placeholders are filled strictly left to right in argument order, and only the four
             ' characters "%var" are replaced each time.
-            For i As Integer = 0 To mlLib.getVarCount(data) - 1
+            For i As Integer = 0 To getVarCount(data) - 1
                 fPos = data.IndexOf("%var")
                 data = data.Remove(fPos, 4)
                 data = data.Insert(fPos, values(i))
