@@ -245,7 +245,7 @@ Public Class MultiLanguage
             With form
                 .Text = "Select Your Language"
                 .FormBorderStyle = Windows.Forms.FormBorderStyle.FixedDialog
-                .Size = New Point(230, 115)
+                .Size = New Size(230, 115)
             End With
 
             Dim lbl As New Label
@@ -271,8 +271,7 @@ Public Class MultiLanguage
             form.Controls.Add(lbl)
             form.Controls.Add(btn)
 
-            Dim langList As New List(Of String)
-            langList = getLangs(sFile)
+            Dim langList As List(Of String) = getLangs(sFile)
             combo.Text = "Select your Language"
             For i As Integer = 0 To langList.Count - 1
                 combo.Items.Add(langList(i))
