@@ -104,31 +104,31 @@ Public Class MultiLanguage
             If gLangFile = "" Then Return "Error"
 
             'Open File
-            Dim getLine As String()
-            getLine = IO.File.ReadAllLines(gLangFile)
+            Dim lines As String()
+            lines = IO.File.ReadAllLines(gLangFile)
             Dim OpenLine As Integer = -1
 
             'Look for Correct Lang
             ' The header must name the language whole, as getLangs lists it, so that "English"
             ' does not open a later ";[English (UK)" section.
-            For i As Integer = 1 To UBound(getLine)
-                If getLine(i) = ";[" & gLang OrElse getLine(i).StartsWith(";[" & gLang & "//") Then OpenLine = i
+            For i As Integer = 1 To UBound(lines)
+                If lines(i) = ";[" & gLang OrElse lines(i).StartsWith(";[" & gLang & "//") Then OpenLine = i
             Next
 
             If OpenLine = -1 Then Return "Error1"
 
             'Lets the Magic work
-            For i As Integer = OpenLine + 1 To UBound(getLine)
+            For i As Integer = OpenLine + 1 To UBound(lines)
                 ' A line ending in "];" closes the section. If the key is not found before it, the
                 ' result is "Error2". The other codes are: "Error" for no language or file set,
                 ' "Error1" for no section, "Error3" for end of file, and "Error4" for any
                 ' exception.
-                If getLine(i).EndsWith("];") Then Return "Error2"
+                If lines(i).EndsWith("];") Then Return "Error2"
 
-                If getLine(i).StartsWith("//") = False Then
+                If lines(i).StartsWith("//") = False Then
                     ' All of the line after the first "=" is used. For example, "btn1 = Save = now"
                     ' yields "Save = now".
-                    Dim expr As String() = Split(getLine(i), "=", 2)
+                    Dim expr As String() = Split(lines(i), "=", 2)
 
                     If Trim(expr(0)) = Trim(sExpression) Then
                         Dim d As Integer = expr(1).IndexOf("//")
@@ -294,16 +294,16 @@ Public Class MultiLanguage
                 Else
                     'Save...
                     Dim read As New IO.StreamReader(tempLangFile)
-                    Dim set0 As List(Of String) = New List(Of String)
+                    Dim lines As List(Of String) = New List(Of String)
                     While Not read.EndOfStream
-                        set0.Add(read.ReadLine)
+                        lines.Add(read.ReadLine)
                     End While
                     read.Close()
                     ' Only the first line is replaced, and every other line is written back
                     ' unchanged.
-                    set0.Item(0) = combo.Items(combo.SelectedIndex)
+                    lines.Item(0) = combo.Items(combo.SelectedIndex)
                     Dim write As New IO.StreamWriter(tempLangFile)
-                    For Each sElement As String In set0
+                    For Each sElement As String In lines
                         write.WriteLine(sElement)
                     Next
                     write.Flush()
