@@ -160,7 +160,7 @@ Public Class MultiLanguage
     ''' <returns>Returns an Integer.</returns>
     ''' <remarks></remarks>
     Public Function getLangCount(Optional ByVal sFile As String = "") As Integer
-        Dim counter As Integer, wnP As Integer
+        Dim counter As Integer, fPos As Integer
         Dim DataStr As String = ""
 
         If sFile = "" Then
@@ -172,12 +172,12 @@ Public Class MultiLanguage
         If DataStr = "" Then Return (-1)
 
         counter = 0
-        wnP = -1
+        fPos = -1
         For scanCounter As Integer = 0 To 1000
             ' The search starts at index 0, and each ";[" counts as one section, so two headers
             ' after the first line give 2. Only an empty file returns -1.
-            wnP = DataStr.IndexOf(";[", wnP + 1)
-            If wnP = -1 Then Exit For
+            fPos = DataStr.IndexOf(";[", fPos + 1)
+            If fPos = -1 Then Exit For
             counter += 1
         Next
 
@@ -193,11 +193,11 @@ Public Class MultiLanguage
     ''' <remarks></remarks>
     Public Function getVarCount(ByVal data As String) As Integer
         Dim counter As Integer = 0
-        Dim wnp As Integer = 0
+        Dim fPos As Integer = 0
 
         For counter1 As Integer = 0 To Len(data)
-            wnp = data.IndexOf("%var", wnp + 1)
-            If wnp = -1 Then Exit For
+            fPos = data.IndexOf("%var", fPos + 1)
+            If fPos = -1 Then Exit For
             counter += 1
         Next
 
